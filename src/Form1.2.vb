@@ -3,6 +3,22 @@ Partial Public Class Form1
 
 #Region " First Tab "
 
+  Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    SerialPortBox.Items.AddRange(System.IO.Ports.SerialPort.GetPortNames())
+    ' SendNumber and SetButton7a fill the four display positions.
+    ReDim NumberArray(3)
+    DisTab1()
+    DisTab2()
+    DisTab3()
+    DisTab4()
+    DisTab5()
+    DisTab6()
+    DisTab7()
+    DisTab8()
+
+  End Sub
+
   Private Sub ConnectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConnectButton.Click
 
     ' Control is 0 while the port is closed, so a second click cannot reopen it. PortName has to
@@ -797,7 +813,7 @@ Partial Public Class Form1
     NumberArray(2) = DigitBox3.Text
     NumberArray(3) = DigitBox4.Text
 
-    SendNumber()
+    SerialPort1.Write(ESC + Addr + "wca" + NumberArray(0) + NumberArray(1) + NumberArray(2) + NumberArray(3) + CR)
 
   End Sub
 

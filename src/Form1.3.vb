@@ -49,15 +49,14 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' SendNumber fills NumberArray from EnterNumeric7.Value, so the four entries set just above
-    ''' are replaced before anything is written.
+    ''' Sends the four "-" entries set just below, framed as SendNumber frames its digits.
     ''' </summary>
     Private Sub ResetButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetButton7.Click
         NumberArray(0) = "-"
         NumberArray(1) = "-"
         NumberArray(2) = "-"
         NumberArray(3) = "-"
-        SendNumber()
+        SerialPort1.Write(ESC + Addr + "wca" + NumberArray(0) + NumberArray(1) + NumberArray(2) + NumberArray(3) + CR)
         ' Index 10 is the same selection DisTab7 uses for all four digit boxes.
         DigitBox1.SelectedIndex = 10
         DigitBox2.SelectedIndex = 10
@@ -308,6 +307,45 @@ Partial Public Class Form1
         Timer1.Enabled = True
         Timer1.Start()
 
+    End Sub
+
+    ''' <summary>
+    ''' Waits until the reply that CheckState asked for has arrived in full, then routes it by Mode.
+    ''' While AutoCheck5 or AutoCheck6 is ticked, that card is read again.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        If Control = 0 Then
+            Timer1.Stop()
+            Exit Sub
+        End If
+        If SerialPort1.BytesToRead < SerialPort1.ReceivedBytesThreshold Then Exit Sub
+        Timer1.Stop()
+        Serialbuffer = SerialPort1.ReadExisting()
+        CharArray = Serialbuffer.ToCharArray()
+        Select Case Mode
+            Case 1
+                SeeState1()
+            Case 2
+                SeeState2()
+            Case 3
+                SeeState3()
+            Case 4
+                SeeState4()
+            Case 5
+                SeeState5()
+                If AutoCheck5.Checked Then CheckState()
+            Case 6
+                SeeState6()
+                If AutoCheck6.Checked Then CheckState()
+            Case 7
+                DigitBox1.Text = CharArray(0)
+                DigitBox2.Text = CharArray(1)
+                DigitBox3.Text = CharArray(2)
+                DigitBox4.Text = CharArray(3)
+            Case 8
+                TextLine8a.Text = Serialbuffer.Substring(0, 16)
+                TextLine8b.Text = Serialbuffer.Substring(16, 16)
+        End Select
     End Sub
 
     ''' <summary>

@@ -44,12 +44,12 @@ Partial Public Class Form1
     ''' &amp;H1B is 27, the ASCII ESC character. A value of 128 or more would depend on the code
     ''' page and would not compile as a Const.
     ''' </summary>
-    Private Const Prefix As Char = Chr(&H1B)
+    Private Const ESC As Char = Chr(&H1B)
     ''' <summary>
     ''' &amp;HD is 13, the ASCII carriage return. Being a Const, it cannot be changed at run time,
     ''' and every use in the class shares this one value.
     ''' </summary>
-    Private Const Postfix As Char = Chr(&HD)
+    Private Const CR As Char = Chr(&HD)
 
     ''' <summary>
     ''' Holds exactly one character. Until assigned it is Chr(0).

@@ -1,0 +1,40 @@
+Imports System.Windows.Forms
+Imports CP_GARVIDEX531
+Imports Xunit
+
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartListsThePortsWithTheCardsDisabled()
+        Using rig As New Rig(connect:=False)
+            Assert.Contains(Rig.Link, rig.Form.SerialPortBox.Items.Cast(Of String)())
+            Assert.False(rig.Form.TabControl1.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConnectOpensOnceAndCloseCloses()
+        Using rig As New Rig(connect:=False)
+            rig.Form.ConnectButton.PerformClick()
+            Assert.True(rig.Form.SerialPort1.IsOpen)
+            Assert.True(rig.Form.TabControl1.Enabled)
+            rig.Form.ConnectButton.PerformClick()
+            Assert.True(rig.Form.SerialPort1.IsOpen)
+            rig.Form.CloseButton.PerformClick()
+            Assert.False(rig.Form.SerialPort1.IsOpen)
+            Assert.False(rig.Form.TabControl1.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AboutOpensAndOkCloses()
+        Using rig As New Rig(connect:=False)
+            rig.Form.AboutButton.PerformClick()
+            Dim box = Application.OpenForms.OfType(Of AboutBox1)().Single()
+            Assert.Equal("CPGARVIDEX531", box.LabelTitle.Text)
+            box.OKButton.PerformClick()
+            Assert.True(box.IsDisposed)
+        End Using
+    End Sub
+
+End Class
