@@ -1,6 +1,7 @@
 Imports Xunit
 
 ''' <summary>Commands to the cards, read from the far end of the port.</summary>
+<Collection("Port")>
 Public Class CardTests
 
     Private Shared ReadOnly Lime As Drawing.Color = Drawing.Color.Lime

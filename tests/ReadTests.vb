@@ -1,6 +1,7 @@
 Imports Xunit
 
 ''' <summary>Reads of a module: CheckState's request, and Timer1 routing the reply by card.</summary>
+<Collection("Port")>
 Public Class ReadTests
 
     Private Shared ReadOnly Lime As Drawing.Color = Drawing.Color.Lime

@@ -21,7 +21,6 @@ Public Class Rig
     Private Shared Function StartPair() As Process
         IO.File.Delete(FarLink)
         Dim socat = Process.Start("socat", "pty,raw,echo=0,link=" & Link & " pty,raw,echo=0,link=" & FarLink)
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() socat.Kill()
         Dim until = Now.AddSeconds(5)
         Do Until IO.File.Exists(FarLink) Or Now > until
             Threading.Thread.Sleep(50)
@@ -81,4 +80,18 @@ Public Class Rig
         Far.Close()
     End Sub
 
+    ''' <summary>Ends the pair once every test class of the "Port" collection has run.</summary>
+    Public Class PairEnd
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If Not Pair.HasExited Then Pair.Kill()
+        End Sub
+    End Class
+
+End Class
+
+<CollectionDefinition("Port")>
+Public Class PortCollection
+    Implements ICollectionFixture(Of Rig.PairEnd)
 End Class

@@ -2,6 +2,7 @@ Imports System.Windows.Forms
 Imports CP_GARVIDEX531
 Imports Xunit
 
+<Collection("Port")>
 Public Class StartTests
 
     <Fact>
