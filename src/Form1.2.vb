@@ -25,15 +25,24 @@ Partial Public Class Form1
     ' be set before Open.
     If Control = 0 Then
 
-      SerialPort1.PortName = SerialPortBox.SelectedItem
+      ' With no port chosen, or a port that can't be opened, the program stays unconnected.
+      Try
 
-      If Not (SerialPort1.IsOpen = True) Then
+        SerialPort1.PortName = SerialPortBox.SelectedItem
 
-        SerialPort1.Open()
-        Control = 1
-        TabControl1.Enabled = True
+        If Not (SerialPort1.IsOpen = True) Then
 
-      End If
+          SerialPort1.Open()
+          Control = 1
+          TabControl1.Enabled = True
+
+        End If
+
+      Catch ex As Exception
+
+        MsgBox(ex.Message)
+
+      End Try
 
     End If
 
@@ -50,8 +59,9 @@ Partial Public Class Form1
     DisTab7()
     DisTab8()
 
-    ' The port closes before Control returns to 0. From then on the ValueChanged handlers stop
-    ' writing.
+    ' Timer2 stops first, so no LCD character is written to the closed port. The port closes
+    ' before Control returns to 0. From then on the ValueChanged handlers stop writing.
+    Timer2.Stop()
     SerialPort1.Close()
     TabControl1.Enabled = False
     Control = 0

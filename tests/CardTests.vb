@@ -118,6 +118,18 @@ Public Class CardTests
     End Sub
 
     <Fact>
+    Public Sub LcdCloseWhileALineIsSentStopsIt()
+        Using rig As New Rig
+            Dim f = rig.Form
+            rig.Pick(f.TabPage8, f.AddressNumeric8, f.AddressOK8, 8)
+            f.TextLine8a.Text = "Hello"
+            f.SetButton8.PerformClick()
+            f.CloseButton.PerformClick()
+            Assert.Equal(Rig.Frame("8"c, "wc") & Rig.Frame("8"c, "w1") & Rig.Frame("8"c, "wd"), rig.Sent())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LcdClearEmptiesBothLines()
         Using rig As New Rig
             Dim f = rig.Form

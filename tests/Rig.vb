@@ -67,6 +67,22 @@ Public Class Rig
         Return done()
     End Function
 
+    ''' <summary>Runs a click while a timer closes any message box it shows; returns whether one came.</summary>
+    Public Function Warns(ByVal click As Action) As Boolean
+        Dim shown = False
+        Dim closer As New Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(w) w.Modal).ToList()
+                                        shown = True
+                                        box.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        click()
+        closer.Dispose()
+        Return shown
+    End Function
+
     ''' <summary>Shows a card's tab, sets its address and presses its address button; returns what went out.</summary>
     Public Function Pick(ByVal page As TabPage, ByVal numeric As NumericUpDown, ByVal ok As Button, ByVal address As Integer) As String
         Form.TabControl1.SelectedTab = page

@@ -28,6 +28,22 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ConnectWithNoPortOrAMissingPortWarnsAndStaysClosed()
+        Using rig As New Rig(connect:=False)
+            Dim f = rig.Form
+            f.SerialPortBox.SelectedIndex = -1
+            Assert.True(rig.Warns(AddressOf f.ConnectButton.PerformClick))
+            f.SerialPortBox.SelectedIndex = f.SerialPortBox.Items.Add("/dev/ttyUSB99")
+            Assert.True(rig.Warns(AddressOf f.ConnectButton.PerformClick))
+            Assert.False(f.SerialPort1.IsOpen)
+            Assert.False(f.TabControl1.Enabled)
+            f.SerialPortBox.SelectedItem = Rig.Link
+            f.ConnectButton.PerformClick()
+            Assert.True(f.SerialPort1.IsOpen)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AboutOpensAndOkCloses()
         Using rig As New Rig(connect:=False)
             rig.Form.AboutButton.PerformClick()
