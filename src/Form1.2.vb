@@ -95,7 +95,7 @@ Partial Public Class Form1
     DisTab8()
 
     GPanel1.Enabled = True
-    ChecckButton1.Enabled = True
+    CheckButton1.Enabled = True
     ResetButton1.Enabled = True
     Mode = 1
     ' Every command is ESC, then this one-character address, then the command letters and a CR.
@@ -712,7 +712,7 @@ Partial Public Class Form1
     TextLine8a.Text = Store1a
     TextLine8b.Text = Store1b
     StatusLine = 1
-    DispalyLcd()
+    DisplayLcd()
 
   End Sub
 
@@ -721,7 +721,7 @@ Partial Public Class Form1
     TextLine8a.Text = Store2a
     TextLine8b.Text = Store2b
     StatusLine = 1
-    DispalyLcd()
+    DisplayLcd()
 
   End Sub
 
@@ -730,31 +730,31 @@ Partial Public Class Form1
     TextLine8a.Text = Store3a
     TextLine8b.Text = Store3b
     StatusLine = 1
-    DispalyLcd()
+    DisplayLcd()
 
   End Sub
 
   Private Sub SetButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetButton8.Click
 
     StatusLine = 1
-    DispalyLcd()
+    DisplayLcd()
 
   End Sub
 
-  Sub DispalyLcd()
+  Sub DisplayLcd()
 
     If StatusLine = 1 Then
 
       SerialPort1.Write(Chr(27) & Addr & "wc" & Chr(13))
       SerialPort1.Write(Chr(27) & Addr & "w1" & Chr(13))
       SerialPort1.Write(Chr(27) & Addr & "wd" & Chr(13))
-      LineLenght = TextLine8a.Text.Length
+      LineLength = TextLine8a.Text.Length
 
-      If LineLenght > 0 Then
+      If LineLength > 0 Then
 
         TempCount = 0
         ' LineToSend keeps the text as it is at this moment, so edits to the box while the timer
-        ' runs do not change what is sent. LineLenght was taken from the same text and must stay
+        ' runs do not change what is sent. LineLength was taken from the same text and must stay
         ' in step with it.
         LineToSend = TextLine8a.Text
         Timer2.Enabled = True
@@ -772,9 +772,9 @@ Partial Public Class Form1
 
       SerialPort1.Write(Chr(27) & Addr & "w2" & Chr(13))
       SerialPort1.Write(Chr(27) & Addr & "wd" & Chr(13))
-      LineLenght = TextLine8b.Text.Length
+      LineLength = TextLine8b.Text.Length
 
-      If LineLenght > 0 Then
+      If LineLength > 0 Then
 
         TempCount = 0
         LineToSend = TextLine8b.Text
@@ -789,7 +789,7 @@ Partial Public Class Form1
 
   ''' <summary>
   ''' Writes one character per tick from LineToSend. The timer is only started for a non-empty line,
-  ''' so LineLenght is at least 1 here. TempCount therefore reaches LineLenght exactly, and
+  ''' so LineLength is at least 1 here. TempCount therefore reaches LineLength exactly, and
   ''' Substring never reads past the end.
   ''' </summary>
   Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
@@ -797,13 +797,13 @@ Partial Public Class Form1
     SerialPort1.Write(LineToSend.Substring(TempCount, 1))
     TempCount = TempCount + 1
 
-    If TempCount = LineLenght Then
+    If TempCount = LineLength Then
 
       SerialPort1.Write(Chr(27))
       Timer2.Stop()
       If StatusLine = 1 Then
         StatusLine = 2
-        DispalyLcd()
+        DisplayLcd()
       End If
 
     End If

@@ -210,7 +210,7 @@ Partial Public Class Form1
     Public Sub ResetAll()
         SerialPort1.Write(ESC + Addr + "wa00000000" + CR)
     End Sub
-    Private Sub ChecckButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChecckButton1.Click
+    Private Sub CheckButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckButton1.Click
         Mode = 1
         CheckState()
 
@@ -386,7 +386,7 @@ Partial Public Class Form1
 
     Public Sub DisTab1()
         GPanel1.Enabled = False
-        ChecckButton1.Enabled = False
+        CheckButton1.Enabled = False
         ResetButton1.Enabled = False
         ' Silver marks an unknown state, kept apart from Lime (off) and Red (on) as set by
         ' SeeState1.

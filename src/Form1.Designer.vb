@@ -35,7 +35,7 @@ Partial Class Form1
         Me.TabPage8 = New System.Windows.Forms.TabPage
         Me.AddressNumeric1 = New System.Windows.Forms.NumericUpDown
         Me.AddressOK1 = New System.Windows.Forms.Button
-        Me.ChecckButton1 = New System.Windows.Forms.Button
+        Me.CheckButton1 = New System.Windows.Forms.Button
         Me.ResetButton1 = New System.Windows.Forms.Button
         Me.GPanel1 = New System.Windows.Forms.Panel
         Me.CButton1 = New System.Windows.Forms.Button
@@ -230,7 +230,7 @@ Partial Class Form1
         '
         Me.TabPage1.Controls.Add(Me.AddressNumeric1)
         Me.TabPage1.Controls.Add(Me.AddressOK1)
-        Me.TabPage1.Controls.Add(Me.ChecckButton1)
+        Me.TabPage1.Controls.Add(Me.CheckButton1)
         Me.TabPage1.Controls.Add(Me.ResetButton1)
         Me.TabPage1.Controls.Add(Me.GPanel1)
         Me.TabPage1.Text = "Relays 1"
@@ -316,11 +316,11 @@ Partial Class Form1
         Me.AddressOK1.Size = New System.Drawing.Size(90, 23)
         Me.AddressOK1.Text = "Set address"
         '
-        'ChecckButton1
+        'CheckButton1
         '
-        Me.ChecckButton1.Location = New System.Drawing.Point(162, 10)
-        Me.ChecckButton1.Size = New System.Drawing.Size(100, 23)
-        Me.ChecckButton1.Text = "Check outputs"
+        Me.CheckButton1.Location = New System.Drawing.Point(162, 10)
+        Me.CheckButton1.Size = New System.Drawing.Size(100, 23)
+        Me.CheckButton1.Text = "Check outputs"
         '
         'ResetButton1
         '
@@ -1269,7 +1269,7 @@ Partial Class Form1
     Friend WithEvents SerialPortBox As System.Windows.Forms.ComboBox
     Friend WithEvents ChoiceLabel As System.Windows.Forms.Label
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents ChecckButton1 As System.Windows.Forms.Button
+    Friend WithEvents CheckButton1 As System.Windows.Forms.Button
     Friend WithEvents AddressOK1 As System.Windows.Forms.Button
     Friend WithEvents AddressNumeric1 As System.Windows.Forms.NumericUpDown
     Friend WithEvents GPanel1 As System.Windows.Forms.Panel

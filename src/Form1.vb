@@ -74,7 +74,7 @@ Partial Public Class Form1
     ''' Same Byte range as above: a length over 255 cannot be stored here and raises
     ''' OverflowException when assigned from a larger integer.
     ''' </summary>
-    Private LineLenght As Byte
+    Private LineLength As Byte
     ''' <summary>
     ''' Byte range 0 to 255 applies. A count or status past 255 throws rather than wrapping to 0.
     ''' </summary>

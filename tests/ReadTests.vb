@@ -14,10 +14,10 @@ Public Class ReadTests
             Dim f = rig.Form
             rig.Pick(f.TabPage2, f.AddressNumeric2, f.AddressOK2, 2)
             Assert.Equal(Rig.Frame("3"c, "ra"), rig.Pick(f.TabPage1, f.AddressNumeric1, f.AddressOK1, 3))
-            Assert.True(f.GPanel1.Enabled And f.ChecckButton1.Enabled And f.ResetButton1.Enabled)
+            Assert.True(f.GPanel1.Enabled And f.CheckButton1.Enabled And f.ResetButton1.Enabled)
             Assert.False(f.GPanel2.Enabled Or f.CheckButton2.Enabled Or f.ResetButton2.Enabled)
             f.AddressNumeric1.Value = 4
-            Assert.False(f.GPanel1.Enabled Or f.ChecckButton1.Enabled Or f.ResetButton1.Enabled)
+            Assert.False(f.GPanel1.Enabled Or f.CheckButton1.Enabled Or f.ResetButton1.Enabled)
         End Using
     End Sub
 
@@ -96,7 +96,7 @@ Public Class ReadTests
             Assert.False(rig.Answer("1111", Function() f.SPanel1.BackColor <> Drawing.Color.Silver))
             Assert.True(rig.Answer("1110", Function() f.SPanel1.BackColor = Red))
             Assert.Equal(Lime, f.SPanel8.BackColor)
-            f.ChecckButton1.PerformClick()
+            f.CheckButton1.PerformClick()
             f.CloseButton.PerformClick()
             Assert.False(rig.Answer("00000000", Function() f.SPanel1.BackColor <> Drawing.Color.Silver))
         End Using
