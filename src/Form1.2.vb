@@ -649,14 +649,14 @@ Partial Public Class Form1
   Private Sub LightOnButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LightOnButton8.Click
 
     ' The backlight level travels as one ASCII digit, so level 3 sends "wl3".
-    SerialPort1.Write(Chr(27) & Addr & "wl" & Chr(LightNumeric8.Value + 48) & Chr(13))
+    SerialPort1.Write(ESC & Addr & "wl" & Chr(LightNumeric8.Value + 48) & CR)
 
   End Sub
 
   Private Sub LightOffButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LightOffButton8.Click
 
     ' This is the same command the level control sends at 0.
-    SerialPort1.Write(Chr(27) & Addr & "wl0" & Chr(13))
+    SerialPort1.Write(ESC & Addr & "wl0" & CR)
 
   End Sub
 
@@ -666,7 +666,7 @@ Partial Public Class Form1
     ' nothing.
     If Control = 1 Then
 
-      SerialPort1.Write(Chr(27) & Addr & "wl" & Chr(LightNumeric8.Value + 48) & Chr(13))
+      SerialPort1.Write(ESC & Addr & "wl" & Chr(LightNumeric8.Value + 48) & CR)
 
     End If
 
@@ -676,7 +676,7 @@ Partial Public Class Form1
 
     ' "wc" clears the display. The boxes are emptied too, so a later send writes only the
     ' line-select commands.
-    SerialPort1.Write(Chr(27) & Addr & "wc" & Chr(13))
+    SerialPort1.Write(ESC & Addr & "wc" & CR)
     TextLine8a.Text = ""
     TextLine8b.Text = ""
 
@@ -745,9 +745,9 @@ Partial Public Class Form1
 
     If StatusLine = 1 Then
 
-      SerialPort1.Write(Chr(27) & Addr & "wc" & Chr(13))
-      SerialPort1.Write(Chr(27) & Addr & "w1" & Chr(13))
-      SerialPort1.Write(Chr(27) & Addr & "wd" & Chr(13))
+      SerialPort1.Write(ESC & Addr & "wc" & CR)
+      SerialPort1.Write(ESC & Addr & "w1" & CR)
+      SerialPort1.Write(ESC & Addr & "wd" & CR)
       LineLength = TextLine8a.Text.Length
 
       If LineLength > 0 Then
@@ -770,8 +770,8 @@ Partial Public Class Form1
 
     If StatusLine = 2 Then
 
-      SerialPort1.Write(Chr(27) & Addr & "w2" & Chr(13))
-      SerialPort1.Write(Chr(27) & Addr & "wd" & Chr(13))
+      SerialPort1.Write(ESC & Addr & "w2" & CR)
+      SerialPort1.Write(ESC & Addr & "wd" & CR)
       LineLength = TextLine8b.Text.Length
 
       If LineLength > 0 Then
@@ -799,7 +799,7 @@ Partial Public Class Form1
 
     If TempCount = LineLength Then
 
-      SerialPort1.Write(Chr(27))
+      SerialPort1.Write(ESC)
       Timer2.Stop()
       If StatusLine = 1 Then
         StatusLine = 2
